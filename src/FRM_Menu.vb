@@ -127,6 +127,8 @@ Public Class FRM_menu
             fecha = True
             Application.Exit()
         End If
+        ' Under Mono the MDI client area is stacked over the sidebar; this puts it back on top.
+        CMD_Ocultar.BringToFront()
         FlowLayoutPanel1.Width = 0
         CMD_Ocultar.Left = 0
         CMD_Ocultar.Text = ">"
@@ -144,6 +146,8 @@ Public Class FRM_menu
         ' exact ">" and "<" texts.
         If CMD_Ocultar.Text = ">" Then
             FlowLayoutPanel1.Width = 39
+            ' Mono leaves a panel first shown with width 0 unmapped; hiding and showing it maps it.
+            FlowLayoutPanel1.Hide() : FlowLayoutPanel1.Show()
             CMD_Ocultar.Left = 39
             CMD_Ocultar.Text = "<"
             ToolTip1.SetToolTip(CMD_Ocultar, "Ocultar barra lateral")
