@@ -113,6 +113,8 @@ erro:
         If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' The chosen printer is copied to the document before Print so the output goes there.
             Documento.PrinterSettings() = PrintDialog1.PrinterSettings
+            ' Mono's preview keeps its own controller on the document; this one sends it to the printer.
+            Documento.PrintController = New StandardPrintController
             Documento.Print()
         End If
 

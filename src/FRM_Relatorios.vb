@@ -76,6 +76,20 @@ Public Class FRM_Relatorios
         ' changed elsewhere appear. Each tick opens and closes its own connection.
         Timer1.Interval = 5000
         Timer1.Enabled = True
+        For Each barra In PrintPreviewDialog1.Controls.OfType(Of ToolBar)()
+            AddHandler barra.ButtonClick, AddressOf Visualizacao_ButtonClick
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Mono's preview dialog leaves its print button (the first one) doing nothing: this sends the
+    ''' listing to the printer, past the preview's own controller.
+    ''' </summary>
+    Private Sub Visualizacao_ButtonClick(ByVal sender As Object, ByVal e As ToolBarButtonClickEventArgs)
+        If e.Button Is CType(sender, ToolBar).Buttons(0) Then
+            Documento.PrintController = New Printing.StandardPrintController
+            Documento.Print()
+        End If
     End Sub
 
     ''' <summary>
@@ -462,6 +476,15 @@ Public Class FRM_Relatorios
         End If
     End Sub
 
+    Private Sub Documento_QueryPageSettings(ByVal sender As Object, ByVal e As Printing.QueryPageSettingsEventArgs) Handles Documento.QueryPageSettings
+        ' Mono gives a landscape page the bounds of a portrait one, which cuts off its right side;
+        ' the same page is asked for as paper turned on its side.
+        If e.PageSettings.Landscape Then
+            e.PageSettings.PaperSize = New Printing.PaperSize("", e.PageSettings.PaperSize.Height, e.PageSettings.PaperSize.Width)
+            e.PageSettings.Landscape = False
+        End If
+    End Sub
+
     Private Sub CMD_Imprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMD_Imprimir.Click
         ' Any error from the dialogs or from rendering pages is shown in a message box instead of
         ' propagating.
@@ -485,6 +508,9 @@ Public Class FRM_Relatorios
 
             .Landscape = True
         End With
+        ' Mono's print dialog leaves its printing controller on the document, which the preview
+        ' would print through instead of showing the pages.
+        Documento.PrintController = New Printing.StandardPrintController
         With Me.PrintPreviewDialog1
             .Document = Documento
             .ShowDialog()
