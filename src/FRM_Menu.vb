@@ -7,7 +7,9 @@ Public Class FRM_menu
 #End Region
 #Region "Menus"
     Private Sub SairToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SairToolStripMenuItem.Click
-        Application.Exit()
+        ' Mono's Application.Exit skips FormClosed and its thanks message; closing the main window
+        ' asks and thanks, then ends the program.
+        Me.Close()
     End Sub
     Private Sub LivrosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LivrosToolStripMenuItem.Click
         Dim chamaForm As New FRM_CadLivros
