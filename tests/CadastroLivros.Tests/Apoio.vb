@@ -3,8 +3,8 @@ Imports System.Reflection
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' What the tests share: a Banco.mdb made from the shipped schema beside the program, the forms as
-''' the program makes them, and answers to the message boxes that they open.
+''' What the tests share: a Banco.mdb made from the shipped schema beside the program, the windows
+''' as the program opens them, and answers to the message boxes and dialogs that they open.
 ''' </summary>
 Public MustInherit Class Apoio
     Implements IDisposable
@@ -18,18 +18,21 @@ Public MustInherit Class Apoio
 
     Protected Shared Sub NovoBanco(ByVal ParamArray livros As Object()())
         IO.File.WriteAllBytes(Banco, New Byte() {})
+        Executar(IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "Banco.sql")))
+        For Each l In livros
+            Executar("INSERT INTO Livros (Titulo, Autor, Editora, Ano, Aquisicao, Obs, Genero, Status) VALUES (?, ?, ?, ?, ?, ?, ?, ?)", l)
+        Next
+    End Sub
+
+    Protected Shared Sub Executar(ByVal sql As String, ByVal ParamArray valores As Object())
         Dim cx As New ClasseConexao
         cx.Conectar()
-        Dim rs As New ADODB.Recordset
-        rs.Open(IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "Banco.sql")), cx.Conn)
-        For Each l In livros
-            Dim cmd As New ADODB.Command With {.ActiveConnection = cx.Conn,
-                .CommandText = "INSERT INTO Livros (Titulo, Autor, Editora, Ano, Aquisicao, Obs, Genero, Status) VALUES (?, ?, ?, ?, ?, ?, ?, ?)"}
-            For Each v In l
-                cmd.Parameters.Append(cmd.CreateParameter(, , , , v))
-            Next
-            rs.Open(cmd)
+        Dim cmd As New ADODB.Command With {.ActiveConnection = cx.Conn, .CommandText = sql}
+        For Each v In valores
+            cmd.Parameters.Append(cmd.CreateParameter(, , , , v))
         Next
+        Dim rs As New ADODB.Recordset
+        rs.Open(cmd)
         cx.desconectar()
     End Sub
 
@@ -56,6 +59,19 @@ Public MustInherit Class Apoio
         Return menu
     End Function
 
+    ''' <summary>A new Banco.mdb with these books, and the window T opened from the Cadastro menu.</summary>
+    Protected Shared Function Abrir(Of T As Form)(ByVal ParamArray livros As Object()()) As T
+        NovoBanco(livros)
+        Dim menu = AbrirMenu()
+        If GetType(T) Is GetType(FRM_CadLivros) Then
+            menu.LivrosToolStripMenuItem.PerformClick()
+        Else
+            menu.RelatóriosToolStripMenuItem.PerformClick()
+        End If
+        Esperar()
+        Return menu.MdiChildren.OfType(Of T)().Single()
+    End Function
+
     Protected Shared Sub Esperar(Optional ByVal ms As Integer = 100)
         Dim fim As Date = Now.AddMilliseconds(ms)
         Do
@@ -76,8 +92,9 @@ Public MustInherit Class Apoio
 End Class
 
 ''' <summary>
-''' Answers, in order, the modal windows that the program opens on this thread, and keeps their texts.
-''' A message box gets the next answer (else its first button, found by Mono's English caption); any other dialog is closed.
+''' Answers, in order, the modal windows that the program opens on this thread, and keeps their texts
+''' (a dialog's type name). Each gets the button captioned with the next answer, in Mono's English,
+''' else its first button; a dialog with no buttons is closed.
 ''' </summary>
 Public Class Caixas
     Implements IDisposable
@@ -92,20 +109,19 @@ Public Class Caixas
     End Sub
 
     Private Sub relogio_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles relogio.Tick
-        For Each f As Form In Application.OpenForms
-            If Not f.Modal Then Continue For
-            Dim texto As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            If texto Is Nothing Then
-                Textos.Add(f.GetType().Name)
-                f.Close()
-                Return
-            End If
-            Textos.Add(texto.GetValue(f))
-            Dim botoes As Button() = f.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-            Dim resposta As String = If(respostas.Count > 0, respostas.Dequeue().ToString(), botoes(0).Text)
-            botoes.First(Function(b) b IsNot Nothing AndAlso b.Text = resposta).PerformClick()
-            Return
-        Next
+        Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal AndAlso x.Visible)
+        If f Is Nothing Then Return
+        Dim campo = Function(nome As String) f.GetType().GetField(nome, BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim botoes As IEnumerable(Of Button) = f.Controls.OfType(Of Button)()
+        If campo("msgbox_text") Is Nothing Then
+            Textos.Add(f.GetType().Name)
+        Else
+            Textos.Add(campo("msgbox_text").GetValue(f))
+            botoes = CType(campo("buttons").GetValue(f), Button())
+        End If
+        Dim resposta As String = If(respostas.Count > 0, respostas.Dequeue().ToString(), Nothing)
+        Dim botao = botoes.FirstOrDefault(Function(b) b IsNot Nothing AndAlso (resposta Is Nothing OrElse b.Text = resposta))
+        If botao Is Nothing Then f.Close() Else botao.PerformClick()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
