@@ -236,6 +236,9 @@ Continua:
         If TXT_Cod.Text = "" And OPT_alterar.Checked = True Then
             MsgBox("Selecione um registro para alterar!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Erro")
             Me.CMD_Ultimo.PerformClick()
+            ' Under Mono the mouse press that checked the button is captured after the message box has taken
+            ' its release, so every later click would come back here: the capture is let go.
+            BeginInvoke(New MethodInvoker(Sub() OPT_alterar.Capture = False))
         Else
             Call HabilitarCampos(False)
             TXT_ano.Select()
@@ -524,6 +527,7 @@ ErrHandler:
             .genero = TXT_Genero.Text
             .cod = TXT_Cod.Text
             .Show()
+            .Visualiza.InvalidatePreview()
             .Select()
         End With
         Exit Sub

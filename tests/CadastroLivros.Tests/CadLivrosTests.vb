@@ -73,9 +73,11 @@ Public Class CadLivrosTests
         Assert.Equal(New Object() {"A", "B revisto"}, Ler("SELECT * FROM Livros ORDER BY Cod", "Titulo"))
         cad.CHK_Baixado.Checked = True
         Using caixas As New Caixas()
-            cad.OPT_alterar.Checked = True
+            ' The mouse press of a click on Alterar; the message box takes its release.
+            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cad.OPT_alterar, {Message.Create(cad.OPT_alterar.Handle, &H201, New IntPtr(1), IntPtr.Zero)})
             Esperar()
             Assert.Equal({"Selecione um registro para alterar!"}, caixas.Textos)
+            Assert.False(cad.OPT_alterar.Capture)
         End Using
     End Sub
 
@@ -164,7 +166,8 @@ Public Class CadLivrosTests
 
     <Fact>
     Public Sub Ficha_mostra_o_livro_na_previa_com_zoom_e_imprime()
-        Dim cad = Abrir(Of FRM_CadLivros)(Livro("Vidas Secas", "Graciliano Ramos", "1938"))
+        Dim cad = Abrir(Of FRM_CadLivros)(Livro("Vidas Secas", "Graciliano Ramos", "1938"), Livro("Dom Casmurro", "Machado"))
+        cad.CMD_PRimeiro.PerformClick()
         cad.CMD_Ficha.PerformClick()
         Esperar()
         Dim ficha As FRM_Ficha = Global.CadastroLivros.My.MyProject.Forms.FRM_Ficha
@@ -174,12 +177,16 @@ Public Class CadLivrosTests
         Assert.Same(ficha.Documento, ficha.Visualiza.Document)
         ficha.NumericUpDown1.Value = 120
         Assert.Equal(1.2, ficha.Visualiza.Zoom)
-        Dim previas As New List(Of Boolean)
-        AddHandler ficha.Documento.PrintPage, Sub(s, e) previas.Add(ficha.Documento.PrintController.IsPreview)
+        Dim paginas As New List(Of String)
+        AddHandler ficha.Documento.PrintPage, Sub(s, e) paginas.Add(If(ficha.Documento.PrintController.IsPreview, "prévia ", "papel ") & ficha.titulo)
+        cad.CMD_Proximo.PerformClick()
+        cad.CMD_Ficha.PerformClick()
+        ficha.Visualiza.Refresh()
+        Esperar()
         Using caixas As New Caixas(DialogResult.OK)
             ficha.CMD_Imprimir.PerformClick()
             Assert.Equal({"DialogForm"}, caixas.Textos)
         End Using
-        Assert.Equal({False}, previas)
+        Assert.Equal({"prévia Dom Casmurro", "papel Dom Casmurro"}, paginas)
     End Sub
 End Class
