@@ -231,14 +231,15 @@ Public Class FRM_Relatorios
             sql = sql & " Cod <> 0 ORDER BY "
             ' Column names are pasted into the SQL, not bound as parameters. They only ever come
             ' from the fixed mapping in the CBO_Ordem handlers.
+            ' The boxes stand beside "Ordenar 1", "2" and "3" in this order.
+            If .CBO_Ordem3.Text <> "" Then
+                sql = sql & ordem3 & " ASC, "
+            End If
             If .CBO_Ordem1.Text <> "" Then
                 sql = sql & ordem1 & " ASC, "
             End If
             If .CBO_Ordem2.Text <> "" Then
                 sql = sql & ordem2 & " ASC, "
-            End If
-            If .CBO_Ordem3.Text <> "" Then
-                sql = sql & ordem3 & " ASC, "
             End If
             ' Every sort column above ends in ", ", so STATUS closes the ORDER BY list whether
             ' zero or three sort columns were chosen.

@@ -42,20 +42,28 @@ Public Class RelatoriosTests
         Assert.Equal({"Dom Casmurro", "Iracema", "Memorias Postumas"}, Titulos(rel))
     End Sub
 
+    ''' <summary>Chooses the item in the sort box that stands beside the label "Ordenar n".</summary>
+    Private Shared Sub Ordenar(ByVal rel As FRM_Relatorios, ByVal n As Integer, ByVal item As String)
+        Dim rotulo = rel.CBO_Ordem1.Parent.Controls.OfType(Of Label)().Single(Function(l) l.Text = "Ordenar " & n)
+        Dim meio As Integer = rotulo.Top + rotulo.Height \ 2
+        Dim caixas = {rel.CBO_Ordem1, rel.CBO_Ordem2, rel.CBO_Ordem3}
+        caixas.Single(Function(c) c.Top <= meio AndAlso meio <= c.Bottom).SelectedItem = item
+    End Sub
+
     <Fact>
-    Public Sub Ordena_por_ate_tres_colunas()
+    Public Sub Ordena_por_ate_tres_colunas_na_ordem_dos_rotulos()
         Dim rel = Abrir(Of FRM_Relatorios)(Cinco)
         rel.CHK_Baixado.Checked = True
-        rel.CBO_Ordem1.SelectedItem = "Autor"
+        Ordenar(rel, 1, "Autor")
         Assert.Equal({"Vidas Secas", "O Guarani"}, Titulos(rel))
         rel.CHK_Baixado.Checked = False
-        rel.CBO_Ordem1.SelectedItem = "Ano"
+        Ordenar(rel, 1, "Ano")
         Assert.Equal({"Iracema", "Memorias Postumas", "Dom Casmurro"}, Titulos(rel))
-        rel.CBO_Ordem1.SelectedItem = "Autor"
-        rel.CBO_Ordem2.SelectedItem = "Titulo"
-        rel.CBO_Ordem3.SelectedItem = "Código"
+        Ordenar(rel, 1, "Autor")
+        Ordenar(rel, 2, "Titulo")
         Assert.Equal({"Iracema", "Dom Casmurro", "Memorias Postumas"}, Titulos(rel))
-        rel.CBO_Ordem2.SelectedItem = "Ano"
+        Ordenar(rel, 2, "Genero")
+        Ordenar(rel, 3, "Ano")
         Assert.Equal({"Iracema", "Memorias Postumas", "Dom Casmurro"}, Titulos(rel))
     End Sub
 
