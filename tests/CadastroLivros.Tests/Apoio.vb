@@ -94,12 +94,14 @@ End Class
 ''' <summary>
 ''' Answers, in order, the modal windows that the program opens on this thread, and keeps their texts
 ''' (a dialog's type name). Each gets the button captioned with the next answer, in Mono's English,
-''' else its first button; a dialog with no buttons is closed.
+''' else its first button; a dialog with no buttons is closed once Pronta says so, or after 10 s.
 ''' </summary>
 Public Class Caixas
     Implements IDisposable
 
     Public ReadOnly Textos As New List(Of String)
+    Public Pronta As Func(Of Boolean) = Function() True
+    Private esperas As Integer
     Private ReadOnly respostas As Queue(Of DialogResult)
     Private WithEvents relogio As New Timer With {.Interval = 50}
 
@@ -114,6 +116,7 @@ Public Class Caixas
         Dim campo = Function(nome As String) f.GetType().GetField(nome, BindingFlags.NonPublic Or BindingFlags.Instance)
         Dim botoes As IEnumerable(Of Button) = f.Controls.OfType(Of Button)()
         If campo("msgbox_text") Is Nothing Then
+            If Not botoes.Any() AndAlso Not Pronta() AndAlso esperas < 200 Then esperas += 1 : Return
             Textos.Add(f.GetType().Name)
         Else
             Textos.Add(campo("msgbox_text").GetValue(f))

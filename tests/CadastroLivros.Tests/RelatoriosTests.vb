@@ -75,7 +75,9 @@ Public Class RelatoriosTests
                                                 previas.Add(rel.Documento.PrintController.IsPreview)
                                                 Assert.True(e.PageBounds.Width > e.PageBounds.Height)
                                             End Sub
-        Using caixas As New Caixas(DialogResult.OK)
+        Dim desenhada As Boolean
+        AddHandler rel.Documento.EndPrint, Sub(s, e) desenhada = desenhada OrElse rel.Documento.PrintController.IsPreview
+        Using caixas As New Caixas(DialogResult.OK) With {.Pronta = Function() desenhada}
             rel.CMD_Imprimir.PerformClick()
             Assert.Equal({"DialogForm", "PrintPreviewDialog"}, caixas.Textos)
         End Using
