@@ -175,7 +175,7 @@ Continua:
                 rs.AbsolutePosition = posicao + 1
             Else
                 If rs.RecordCount <> 0 Then
-                    rs.AbsolutePosition = posicao + 1
+                    rs.AbsolutePosition = rs.RecordCount
                 End If
             End If
             If rs.AbsolutePosition >= posicao Or rs.AbsolutePosition >= 0 Then
@@ -277,14 +277,14 @@ Continua:
         rs.Open(sql, cx.Conn, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         While rs.EOF = False
             TXT_Cod.AutoCompleteCustomSource.Add(rs.Fields("Cod").Value)
-            TXT_ano.AutoCompleteCustomSource.Add(rs.Fields("Ano").Value)
-            TXT_titulo.AutoCompleteCustomSource.Add(rs.Fields("titulo").Value)
-            TXT_Autor.AutoCompleteCustomSource.Add(rs.Fields("Autor").Value)
-            TXT_Editora.AutoCompleteCustomSource.Add(rs.Fields("editora").Value)
-            TXT_ano.AutoCompleteCustomSource.Add(rs.Fields("ano").Value)
-            TXT_Aquisicao.AutoCompleteCustomSource.Add(rs.Fields("aquisicao").Value)
-            TXT_obs.AutoCompleteCustomSource.Add(rs.Fields("obs").Value)
-            TXT_Genero.AutoCompleteCustomSource.Add(rs.Fields("genero").Value)
+            TXT_ano.AutoCompleteCustomSource.Add(rs.Fields("Ano").Value & "")
+            TXT_titulo.AutoCompleteCustomSource.Add(rs.Fields("titulo").Value & "")
+            TXT_Autor.AutoCompleteCustomSource.Add(rs.Fields("Autor").Value & "")
+            TXT_Editora.AutoCompleteCustomSource.Add(rs.Fields("editora").Value & "")
+            TXT_ano.AutoCompleteCustomSource.Add(rs.Fields("ano").Value & "")
+            TXT_Aquisicao.AutoCompleteCustomSource.Add(rs.Fields("aquisicao").Value & "")
+            TXT_obs.AutoCompleteCustomSource.Add(rs.Fields("obs").Value & "")
+            TXT_Genero.AutoCompleteCustomSource.Add(rs.Fields("genero").Value & "")
             rs.MoveNext()
         End While
         rs = Nothing
@@ -396,7 +396,7 @@ Continua:
             GoTo Continua
 ErrHandler:
             MsgBox("Erro ao inserir registro" + vbCr + "==> " + Err.Description, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Erro")
-            rs.Close()
+            If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
 Continua:
             rs = Nothing
             cx.desconectar()
@@ -449,7 +449,7 @@ Continua:
 ErrHandler:
         MsgBox("Erro ao pesquisar registro" + vbCr + "==> " + Err.Description, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Erro")
 Continua:
-        If rs.RecordCount <= 0 Then
+        If rs.State = ADODB.ObjectStateEnum.adStateClosed OrElse rs.RecordCount <= 0 Then
             LB_Mensagem.Text = "Registro não localizado"
             LB_Posicao.Text = "Registro: " & 0 & " de " & 0
         Else
@@ -467,13 +467,13 @@ Continua:
         With Me
             If rs.Fields("COD").Value <> "" Then
                 .TXT_Cod.Text = rs.Fields("cod").Value
-                .TXT_titulo.Text = rs.Fields("Titulo").Value
-                .TXT_Autor.Text = rs.Fields("Autor").Value
-                .TXT_Editora.Text = rs.Fields("Editora").Value
-                .TXT_ano.Text = rs.Fields("Ano").Value
-                .TXT_Aquisicao.Text = rs.Fields("aquisicao").Value
-                .TXT_obs.Text = rs.Fields("obs").Value
-                .TXT_Genero.Text = rs.Fields("genero").Value
+                .TXT_titulo.Text = rs.Fields("Titulo").Value & ""
+                .TXT_Autor.Text = rs.Fields("Autor").Value & ""
+                .TXT_Editora.Text = rs.Fields("Editora").Value & ""
+                .TXT_ano.Text = rs.Fields("Ano").Value & ""
+                .TXT_Aquisicao.Text = rs.Fields("aquisicao").Value & ""
+                .TXT_obs.Text = rs.Fields("obs").Value & ""
+                .TXT_Genero.Text = rs.Fields("genero").Value & ""
                 If rs.Fields("status").Value = 0 Then
                     LB_Mensagem.Text = "Livro baixado"
                 Else

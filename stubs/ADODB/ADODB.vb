@@ -23,6 +23,11 @@ Namespace ADODB
         adParamInput
     End Enum
 
+    Public Enum ObjectStateEnum
+        adStateClosed
+        adStateOpen
+    End Enum
+
     Public Class Connection
         Public ConnectionString As String
         Friend Conexao As SqliteConnection
@@ -72,11 +77,21 @@ Namespace ADODB
         Public Value As Object
     End Class
 
-    ''' <summary>Holds every row of its SELECT, as a keyset cursor does; other statements are only run.</summary>
+    ''' <summary>
+    ''' Holds every row of its SELECT, as a keyset cursor does; other statements are only run and leave
+    ''' it closed, where RecordCount and Close fail.
+    ''' </summary>
     Public Class Recordset
         Private ReadOnly colunas As New Dictionary(Of String, Integer)(StringComparer.OrdinalIgnoreCase)
         Private ReadOnly linhas As New List(Of Object())
         Private atual As Integer
+        Private estado As ObjectStateEnum
+
+        Public ReadOnly Property State As ObjectStateEnum
+            Get
+                Return estado
+            End Get
+        End Property
 
         Public Sub Open(ByVal Source As Object, Optional ByVal ActiveConnection As Connection = Nothing,
                         Optional ByVal CursorType As CursorTypeEnum = CursorTypeEnum.adOpenUnspecified,
@@ -103,12 +118,14 @@ Namespace ADODB
                     leitor.GetValues(valores)
                     linhas.Add(valores)
                 End While
+                estado = If(leitor.FieldCount > 0, ObjectStateEnum.adStateOpen, ObjectStateEnum.adStateClosed)
             End Using
             atual = 0
         End Sub
 
         Public ReadOnly Property RecordCount As Integer
             Get
+                If State = ObjectStateEnum.adStateClosed Then Throw New InvalidOperationException("O recordset está fechado.")
                 Return linhas.Count
             End Get
         End Property
@@ -143,6 +160,8 @@ Namespace ADODB
         End Property
 
         Public Sub Close()
+            If State = ObjectStateEnum.adStateClosed Then Throw New InvalidOperationException("O recordset está fechado.")
+            estado = ObjectStateEnum.adStateClosed
             linhas.Clear()
         End Sub
     End Class

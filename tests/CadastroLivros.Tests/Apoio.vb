@@ -63,12 +63,15 @@ Public MustInherit Class Apoio
     Protected Shared Function Abrir(Of T As Form)(ByVal ParamArray livros As Object()()) As T
         NovoBanco(livros)
         Dim menu = AbrirMenu()
-        If GetType(T) Is GetType(FRM_CadLivros) Then
-            menu.LivrosToolStripMenuItem.PerformClick()
-        Else
-            menu.RelatóriosToolStripMenuItem.PerformClick()
-        End If
-        Esperar()
+        ' A window that fails to open ends in a question, which is answered here so the test fails.
+        Using New Caixas()
+            If GetType(T) Is GetType(FRM_CadLivros) Then
+                menu.LivrosToolStripMenuItem.PerformClick()
+            Else
+                menu.RelatóriosToolStripMenuItem.PerformClick()
+            End If
+            Esperar()
+        End Using
         Return menu.MdiChildren.OfType(Of T)().Single()
     End Function
 

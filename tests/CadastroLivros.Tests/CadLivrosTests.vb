@@ -42,13 +42,24 @@ Public Class CadLivrosTests
 
     <Fact>
     Public Sub Novo_grava_o_livro_ativo_e_o_mostra()
-        Dim cad = Abrir(Of FRM_CadLivros)(Livro("A", "x"))
+        Dim cad = Abrir(Of FRM_CadLivros)({"A", "x", "E", "2001", DBNull.Value, DBNull.Value, "Romance", 1})
         cad.OPT_Novo.Checked = True
         Preencher(cad, "Vidas Secas")
         Assert.Equal({"Cadastro efetuado com sucesso."}, Aplicar(cad))
         Assert.Equal("Registro: 2 de 2 Vidas Secas", Mostrado(cad))
         Assert.Equal(New Object() {"Vidas Secas", "Graciliano Ramos", "Jose Olympio", "1938", "Compra", "Capa dura", "Romance", 1L},
                      {"Titulo", "Autor", "Editora", "Ano", "Aquisicao", "Obs", "Genero", "Status"}.Select(Function(c) Ler("SELECT * FROM Livros WHERE Cod = 2", c).Single()))
+    End Sub
+
+    <Fact>
+    Public Sub Novo_com_erro_do_banco_so_avisa()
+        Dim cad = Abrir(Of FRM_CadLivros)(Livro("A", "x"))
+        cad.OPT_Novo.Checked = True
+        Preencher(cad, "Vidas Secas")
+        Executar("ALTER TABLE Livros RENAME TO Antigos")
+        Dim textos = Aplicar(cad)
+        Assert.StartsWith("Erro ao inserir registro", textos(0))
+        Assert.StartsWith("Erro ao navegar nos registros", textos(1))
     End Sub
 
     <Fact>
@@ -115,6 +126,10 @@ Public Class CadLivrosTests
         cad.CMD_Pesquisa.PerformClick()
         cad.TXT_titulo.Text = "zzz"
         Aplicar(cad)
+        Assert.Equal("Registro não localizado Registro: 0 de 0", cad.LB_Mensagem.Text & " " & cad.LB_Posicao.Text)
+        cad.CMD_Pesquisa.PerformClick()
+        cad.TXT_Cod.Text = "1,5"
+        Assert.StartsWith("Erro ao pesquisar registro", Aplicar(cad).Single())
         Assert.Equal("Registro não localizado Registro: 0 de 0", cad.LB_Mensagem.Text & " " & cad.LB_Posicao.Text)
     End Sub
 
