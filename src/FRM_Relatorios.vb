@@ -27,13 +27,13 @@ Public Class FRM_Relatorios
         rs.Open(sql, cx.Conn, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         While Not rs.EOF
             TXT_Cod.AutoCompleteCustomSource.Add(rs.Fields("Cod").Value)
-            TXT_ano.AutoCompleteCustomSource.Add(rs.Fields("Ano").Value)
-            TXT_titulo.AutoCompleteCustomSource.Add(rs.Fields("titulo").Value)
-            TXT_Autor.AutoCompleteCustomSource.Add(rs.Fields("Autor").Value)
-            TXT_Editora.AutoCompleteCustomSource.Add(rs.Fields("editora").Value)
-            TXT_Aquisicao.AutoCompleteCustomSource.Add(rs.Fields("aquisicao").Value)
-            TXT_obs.AutoCompleteCustomSource.Add(rs.Fields("obs").Value)
-            TXT_Genero.AutoCompleteCustomSource.Add(rs.Fields("genero").Value)
+            TXT_ano.AutoCompleteCustomSource.Add(rs.Fields("Ano").Value & "")
+            TXT_titulo.AutoCompleteCustomSource.Add(rs.Fields("titulo").Value & "")
+            TXT_Autor.AutoCompleteCustomSource.Add(rs.Fields("Autor").Value & "")
+            TXT_Editora.AutoCompleteCustomSource.Add(rs.Fields("editora").Value & "")
+            TXT_Aquisicao.AutoCompleteCustomSource.Add(rs.Fields("aquisicao").Value & "")
+            TXT_obs.AutoCompleteCustomSource.Add(rs.Fields("obs").Value & "")
+            TXT_Genero.AutoCompleteCustomSource.Add(rs.Fields("genero").Value & "")
             rs.MoveNext()
         End While
         rs = Nothing
@@ -402,14 +402,32 @@ Public Class FRM_Relatorios
         e.Graphics.DrawLine(c, largura, altura, largura, fundo)
 
         ' This is the number of normal-font lines that fit in the margin height. For example, a
-        ' height of 810 units and a line height of 16 gives 50.6, which CLng rounds to 51.
-        qtd = CLng(e.MarginBounds.Height / fonteNormal.GetHeight(e.Graphics))
+        ' height of 810 units and a line height of 16 gives 50.6, which Int cuts to 50.
+        qtd = Int(e.MarginBounds.Height / fonteNormal.GetHeight(e.Graphics))
         ' Data rows start six lines below the top margin, below the title and the header band.
         linhaAtual = 6
 
         ' linhaInicial keeps its value between PrintPage calls, so each page resumes at the first
         ' row not yet printed.
         For contador = linhaInicial To Me.DataGridView1.RowCount - 1
+            ' The row advances by one line plus every vbCrLf found across all seven
+            ' QuebraLinha results together. For example, a title with 2 breaks and an author
+            ' with 1 break advances 4 lines.
+            Dim teste As String = QuebraLinha(DataGridView1.Item(1, contador).Value.ToString, 15)
+            teste &= QuebraLinha(DataGridView1.Item(2, contador).Value.ToString, 14)
+            teste &= QuebraLinha(DataGridView1.Item(3, contador).Value.ToString, 10)
+            teste &= QuebraLinha(DataGridView1.Item(4, contador).Value.ToString, 20)
+            teste &= QuebraLinha(DataGridView1.Item(5, contador).Value.ToString, 20)
+            teste &= QuebraLinha(DataGridView1.Item(6, contador).Value.ToString, 20)
+            teste &= QuebraLinha(DataGridView1.Item(7, contador).Value.ToString, 20)
+            ' A row that would run past the bottom margin, over the footer, starts the next page,
+            ' unless it is the first row of this page.
+            If contador > linhaInicial And linhaAtual + UBound(Split(teste, vbCrLf)) + 1 > qtd Then
+                paginaAtual += 1
+                e.HasMorePages = True
+                linhaInicial = contador
+                Exit For
+            End If
 
             ' y is measured from the top margin in normal-font lines.
             y = CLng(altura + (linhaAtual * fonteNormal.GetHeight(e.Graphics)))
@@ -425,16 +443,6 @@ Public Class FRM_Relatorios
 
                 e.Graphics.DrawLine(c2, esquerda, y, largura, y)
 
-                ' The row advances by one line plus every vbCrLf found across all seven
-                ' QuebraLinha results together. For example, a title with 2 breaks and an author
-                ' with 1 break advances 4 lines.
-                Dim teste As String = QuebraLinha(DataGridView1.Item(1, contador).Value.ToString, 15)
-                teste &= QuebraLinha(DataGridView1.Item(2, contador).Value.ToString, 14)
-                teste &= QuebraLinha(DataGridView1.Item(3, contador).Value.ToString, 10)
-                teste &= QuebraLinha(DataGridView1.Item(4, contador).Value.ToString, 20)
-                teste &= QuebraLinha(DataGridView1.Item(5, contador).Value.ToString, 20)
-                teste &= QuebraLinha(DataGridView1.Item(6, contador).Value.ToString, 20)
-                teste &= QuebraLinha(DataGridView1.Item(7, contador).Value.ToString, 20)
                 linhaAtual = linhaAtual + (UBound(Split(teste, vbCrLf)) + 1)
 
                 e.Graphics.DrawLine(c2, esquerda, altura + (linhaAtual * fonteNormal.GetHeight(e.Graphics)), largura, altura + (linhaAtual * fonteNormal.GetHeight(e.Graphics)))
@@ -456,8 +464,8 @@ Public Class FRM_Relatorios
                     paginaAtual += 1
                 End If
 
-                ' More pages are requested only if the page is full and rows remain. Otherwise the
-                ' loop runs to the last row and the job ends on this page.
+                ' More pages are requested here if the page is full and rows remain. Otherwise the
+                ' loop goes on to the next row, or the job ends on this page after the last row.
                 If linhaAtual >= qtd And contador < Me.DataGridView1.RowCount - 1 Then
                     e.HasMorePages = True
                     linhaInicial = contador + 1
@@ -475,6 +483,12 @@ Public Class FRM_Relatorios
             linhaInicial = 0
             paginaAtual = 1
         End If
+        fonteTitulo.Dispose()
+        fontePeuPagina.Dispose()
+        fonteCabecalho.Dispose()
+        fonteNormal.Dispose()
+        c.Dispose()
+        c2.Dispose()
     End Sub
 
     Private Sub Documento_QueryPageSettings(ByVal sender As Object, ByVal e As Printing.QueryPageSettingsEventArgs) Handles Documento.QueryPageSettings

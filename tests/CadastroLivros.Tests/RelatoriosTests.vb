@@ -17,11 +17,11 @@ Public Class RelatoriosTests
 
     <Fact>
     Public Sub Lista_os_ativos_e_se_atualiza_a_cada_5_segundos()
-        Dim rel = Abrir(Of FRM_Relatorios)(Cinco)
-        Assert.Equal({"Dom Casmurro", "Iracema", "Memorias Postumas"}, Titulos(rel))
+        Dim rel = Abrir(Of FRM_Relatorios)(Cinco.Append({"Luciola", "Jose de Alencar", DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, 1}).ToArray())
+        Assert.Equal({"Dom Casmurro", "Iracema", "Memorias Postumas", "Luciola"}, Titulos(rel))
         Executar("INSERT INTO Livros (Titulo, Status) VALUES (?, 1)", "Senhora")
         Esperar(5300)
-        Assert.Equal({"Dom Casmurro", "Iracema", "Memorias Postumas", "Senhora"}, Titulos(rel))
+        Assert.Equal({"Dom Casmurro", "Iracema", "Memorias Postumas", "Luciola", "Senhora"}, Titulos(rel))
     End Sub
 
     <Fact>
@@ -93,13 +93,29 @@ Public Class RelatoriosTests
         Dim rel = Abrir(Of FRM_Relatorios)(Longos())
         Dim estado = Function(nome As String) GetType(FRM_Relatorios).GetField(nome, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(rel)
         Dim inicios As New List(Of Object)
-        AddHandler rel.Documento.PrintPage, Sub(s, e) inicios.Add(estado("linhaInicial") & "/" & estado("paginaAtual") & "/" & e.HasMorePages)
+        Dim margens As Rectangle
+        AddHandler rel.Documento.PrintPage, Sub(s, e)
+                                                inicios.Add(estado("linhaInicial") & "/" & estado("paginaAtual") & "/" & e.HasMorePages)
+                                                margens = e.MarginBounds
+                                            End Sub
         rel.Documento.DefaultPageSettings.Landscape = True
+        Dim previa As PreviewPrintController = Nothing
         For vez = 1 To 2
-            rel.Documento.PrintController = New PreviewPrintController
+            previa = New PreviewPrintController
+            rel.Documento.PrintController = previa
             rel.Documento.Print()
         Next
-        Assert.Equal({"5/2/True", "10/3/True", "15/4/True", "0/1/False", "5/2/True", "10/3/True", "15/4/True", "0/1/False"}, inicios)
+        ' No row's column rules run below the bottom margin, through the footer.
+        For Each pagina In previa.GetPreviewPageInfo()
+            Dim imagem As New Bitmap(pagina.Image)
+            Dim escala As Double = imagem.Height / pagina.PhysicalSize.Height
+            For y = CInt((margens.Bottom + 2) * escala) To imagem.Height - 1
+                For Each x In {margens.Left + 220, margens.Left + 360}
+                    Assert.NotEqual(Color.DarkGray.ToArgb(), imagem.GetPixel(CInt(x * escala), y).ToArgb())
+                Next
+            Next
+        Next
+        Assert.Equal({"4/2/True", "8/3/True", "12/4/True", "16/5/True", "0/1/False", "4/2/True", "8/3/True", "12/4/True", "16/5/True", "0/1/False"}, inicios)
     End Sub
 
     <Theory>
