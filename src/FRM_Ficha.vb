@@ -68,7 +68,9 @@ erro:
         If Dir(IMGpath) <> "" Then
 
             e.Graphics.DrawLine(lapis, txtMargemEsquerda - 20, 75, txtMargemDireita, 75)
-            e.Graphics.DrawImage(Image.FromFile(IMGpath), 10, 10)
+            Using logo As Image = Image.FromFile(IMGpath)
+                e.Graphics.DrawImage(logo, 10, 10)
+            End Using
             incremento = 50
         Else
             e.Graphics.DrawLine(lapis, txtMargemEsquerda, 75, txtMargemDireita, 75)
@@ -91,6 +93,11 @@ erro:
 
 
         e.Graphics.DrawLine(lapis, txtMargemEsquerda, 160, txtMargemDireita, 160)
+        fontFichaTecnica.Dispose()
+        fontrodape.Dispose()
+        fonTituloCampo.Dispose()
+        fontTituloLivro.Dispose()
+        lapis.Dispose()
 
     End Sub
 
