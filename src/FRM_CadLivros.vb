@@ -291,7 +291,7 @@ Continua:
         cx.desconectar()
     End Sub
 
-    Private Sub FRM_CadUsuario_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FRM_CadLivros_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Carrega formulario
         Call DesabilitarCampos()
         LB_Mensagem.Text = ""
@@ -507,7 +507,7 @@ ErrHandler:
         rs = Nothing
     End Sub
 
-    Private Sub FRM_CadUsuario_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+    Private Sub FRM_CadLivros_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         'Seta flag setada para PROVOCAR CODE SENSE DO MENU PRINCIPAL
         FRM_menu.livros = False
     End Sub

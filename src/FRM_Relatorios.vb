@@ -503,7 +503,7 @@ Public Class FRM_Relatorios
     Private Sub CMD_Imprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMD_Imprimir.Click
         ' Any error from the dialogs or from rendering pages is shown in a message box instead of
         ' propagating.
-        On Error GoTo L0
+        On Error GoTo ErrHandler
         Me.PrintDialog1.Document = Documento
 
         Me.PrintDialog1.AllowSomePages = True
@@ -531,7 +531,7 @@ Public Class FRM_Relatorios
             .ShowDialog()
         End With
         Exit Sub
-L0:
+ErrHandler:
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Erro ao imprimir")
     End Sub
 
