@@ -371,7 +371,6 @@ Continua:
 
     Private Sub incluir()
         'Inclui registro
-        Dim incluido As Boolean = False
         With Me
             On Error GoTo ErrHandler
             rs = New ADODB.Recordset

@@ -6,7 +6,6 @@ Public Class FRM_Ficha
     ''' a field left as Nothing prints as an empty value after its label.
     ''' </summary>
     Public titulo, autor, editora, ano, aquisicao, obs, genero, cod As String
-    Dim paginaAtual As Long = 1
     Private Sub FRM_Ficha_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error GoTo erro
         Documento.DocumentName() = titulo
@@ -42,24 +41,16 @@ erro:
 
     Private Sub Documento_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles Documento.PrintPage
         Dim txtMargemEsquerda As Single = e.MarginBounds.Left
-        Dim txtMargemTopo As Single = e.MarginBounds.Top
         Dim txtMargemDireita As Single = e.MarginBounds.Right
-        Dim txtMargemPe As Single = e.MarginBounds.Bottom
         Dim fontFichaTecnica As Font
-        Dim fontrodape As Font
         Dim fonTituloCampo As Font
-        Dim fontTituloLivro As Font
         Dim IMGpath As String
         fontFichaTecnica = New Font("Verdana", 32, FontStyle.Bold)
-        fontrodape = New Font("Verdana", 8)
         fonTituloCampo = New Font("Verdana", 10)
-        fontTituloLivro = New Font("Verdana", 12)
 
         Dim lapis As Pen = New Pen(Brushes.Black)
         IMGpath = Application.StartupPath + "\Logotipo.png"
         Dim incremento As Integer = 0
-        Dim pCabecalho As Long = 1
-        Dim ultimoPagina As Long = 1
         ' PaperSize dimensions are in hundredths of an inch, so this page is 21 by 1.8 inches.
         e.PageSettings.PaperSize = New PaperSize("A2", 2100, 180)
 
@@ -94,9 +85,7 @@ erro:
 
         e.Graphics.DrawLine(lapis, txtMargemEsquerda, 160, txtMargemDireita, 160)
         fontFichaTecnica.Dispose()
-        fontrodape.Dispose()
         fonTituloCampo.Dispose()
-        fontTituloLivro.Dispose()
         lapis.Dispose()
 
     End Sub

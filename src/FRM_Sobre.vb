@@ -21,9 +21,9 @@ Public Class FRM_Sobre
             .LB_SO.Text = "Sistema Operacional:  " & SO 'Exibe o sistema operacional
             .LB_Bits.Text = String.Format("Versão:  {0}", Environment.OSVersion.Platform.ToString)
             'Exibe a quantidade total de memória física instalada em megabytes(MB)
-            .LB_MemoriaFisica.Text = String.Format("Memoria Fisica total:  {0} MBytes", Math.Round(My.Computer.Info.TotalPhysicalMemory / 1048576), 2).ToString
+            .LB_MemoriaFisica.Text = String.Format("Memoria Fisica total:  {0} MBytes", Math.Round(My.Computer.Info.TotalPhysicalMemory / 1048576), 2)
             'Exibe a quantidade disponível de memória física em megabytes(MB)
-            .LB_MemoriaDisponivel.Text = String.Format("Memoria Disponivel:  {0} MBytes", Math.Round(My.Computer.Info.AvailablePhysicalMemory / 1048576), 2).ToString
+            .LB_MemoriaDisponivel.Text = String.Format("Memoria Disponivel:  {0} MBytes", Math.Round(My.Computer.Info.AvailablePhysicalMemory / 1048576), 2)
             'Exibe o nome do usuário logado
             .LB_UserName.Text = String.Format("Usuário logado:  {0}", Environment.UserName)
             'Exibe o nome do computador
