@@ -1,5 +1,3 @@
-Imports System.Text.RegularExpressions
-
 Public Class MenuTests
     Inherits Apoio
 
